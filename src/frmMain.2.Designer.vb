@@ -1,0 +1,56 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents lvMain As System.Windows.Forms.ListView
+    Friend WithEvents chdrInputvideo As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chdrTargetFLVfile As System.Windows.Forms.ColumnHeader
+    Friend WithEvents trstrMain As System.Windows.Forms.ToolStrip
+    Friend WithEvents tstrbtnAddfiles As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tstrlblStartsec As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tstrtxtVideoStartsec As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents tstrlblEndsec As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tstrtxtVideoEndsec As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tstrddbtnVideoInterlace As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tstrmnuInterlace As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel5 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tstrtxtVideoPaddingtop As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripLabel6 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tstrtxtVideoPaddingbottom As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip3 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripDropDownButton4 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tstrtxtVideoPaddingleft As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripDropDownButton5 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tstrtxtVideoPaddingright As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents tstrbtnEncode As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tstrddbtnAudioChannels As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tstrmnuStereo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tstrmnuMono As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tstrlblAudiobitrate As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tstrcboAudioBitrate As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripDropDownButton6 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tstrcboAudioSamplingrate As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tstrlblChannels As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tstrlblSize As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tstrcboVideoSize As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tstrlblFramerate As System.Windows.Forms.ToolStripLabel
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' The backup checkbox defaults to checked; this class adds no behaviour.
+''' </summary>
+Public Class frmOptions
+
+End Class
