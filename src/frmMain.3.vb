@@ -8,8 +8,7 @@ Partial Public Class frmMain
     ''' Shared state for the batch: the source directory, the encoder location and the command text
     ''' are set while files are added or during encoding, and read by later steps.
     ''' </summary>
-    Public originalfilenamewithpath, originalfilenamewithoutpath, ffmpegPath, mydocumentspath, selecteddirectory, _
-           extension, presetargument As String
+    Public originalfilenamewithpath As String
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
         ' Saves the filter last used in the dialog, so the next Add Files can reopen on it.
