@@ -92,8 +92,8 @@ Partial Public Class frmMain
 
     End Sub
     Private Sub tstrddbtnAudioChannels_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstrddbtnAudioChannels.DropDownClosed
-        ' The channel choice is saved only when the drop-down closes, after the menu click has set
-        ' the button text.
+        ' The menu clicks save the channel choice too: Mono closes the drop-down before the click
+        ' sets the button text.
         My.Settings.AudioChannels = tstrddbtnAudioChannels.Text
 
     End Sub
@@ -383,12 +383,10 @@ Partial Public Class frmMain
                     arguments += " -padright " & tstrtxtVideoPaddingright.Text & " "
                     arguments += " -padtop " & tstrtxtVideoPaddingtop.Text & " "
                     arguments += " -padbottom " & tstrtxtVideoPaddingbottom.Text & " "
-                    ' Cropping reuses the four padding boxes, so each edge is cropped by the same
-                    ' amount it is padded.
-                    arguments += " -cropleft " & tstrtxtVideoPaddingleft.Text & " "
-                    arguments += " -cropright " & tstrtxtVideoPaddingright.Text & " "
-                    arguments += " -croptop " & tstrtxtVideoPaddingtop.Text & " "
-                    arguments += " -cropbottom " & tstrtxtVideoPaddingbottom.Text & " "
+                    arguments += " -cropleft " & tstrtxtVideoCropleft.Text & " "
+                    arguments += " -cropright " & tstrtxtVideoCropright.Text & " "
+                    arguments += " -croptop " & tstrtxtVideoCroptop.Text & " "
+                    arguments += " -cropbottom " & tstrtxtVideoCropbottom.Text & " "
 
 
                     ' This is a plain text comparison, so only the exact text "0" omits -ss. Any
@@ -412,8 +410,9 @@ Partial Public Class frmMain
                     ' source file's own directory, named from column 2 of the row.
                     arguments = "-i " & chr(34) & originalfilenamewithpath & chr(34) & " " & presetargument & arguments & " " & chr(34) & originalDirectoryPath & lvMain.Items(filestoencodecounter).SubItems(2).Text & chr(34)
                     mybackgroundworkerpassobject.argument = arguments
+                    mybackgroundworkerpassobject.processoutput = Nothing
                     If Not BackgroundWorker1.IsBusy Then
-                        mystopwatch.Start()
+                        mystopwatch.Restart()
                         Try
                             BackgroundWorker1.RunWorkerAsync(mybackgroundworkerpassobject)
                         Catch ex As Exception
@@ -444,10 +443,12 @@ Partial Public Class frmMain
 
     Private Sub tstrmnuMono_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrmnuMono.Click
         tstrddbtnAudioChannels.Text = tstrmnuMono.Text
+        My.Settings.AudioChannels = tstrmnuMono.Text
     End Sub
 
     Private Sub tstrmnuStereo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrmnuStereo.Click
         tstrddbtnAudioChannels.Text = tstrmnuStereo.Text
+        My.Settings.AudioChannels = tstrmnuStereo.Text
     End Sub
 
     Private Sub tstrmnuDeinterlace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrmnuDeinterlace.Click
@@ -487,7 +488,8 @@ Partial Public Class frmMain
     Private Sub tstrbrnOpenoutputfolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrbrnOpenoutputfolder.Click
         ' Opens the directory of the most recently added files, which is also where outputs and
         ' the backup folder are written.
-        System.Diagnostics.Process.Start("explorer.exe", mydocumentspath)
+        ' The trailing backslash is left out: Mono reads it as an unfinished escape and starts nothing.
+        System.Diagnostics.Process.Start("explorer.exe", mydocumentspath?.TrimEnd("\"c))
     End Sub
 
     ''' <summary>

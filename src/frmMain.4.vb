@@ -193,7 +193,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub OpenOutputFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenOutputFolderToolStripMenuItem.Click
-        Process.Start("explorer.exe", mydocumentspath)
+        Process.Start("explorer.exe", mydocumentspath?.TrimEnd("\"c))
     End Sub
 
 End Class

@@ -391,6 +391,7 @@ Partial Public Class frmMain
             ' row as x. The index form is used for writing and x.Text for reading.
             For Each x In lvMain.Items
                 countera += 1
+                extension = x.Text.Substring(x.Text.LastIndexOf(".") + 1)
                 ' Column 4 holds the row's conversion status. Rows whose status is exactly
                 ' "success" keep their target name, so a finished output is not relabelled. Any
                 ' other status text, including an empty one, lets the row be renamed.
@@ -405,9 +406,7 @@ Partial Public Class frmMain
                             ' are cut from the end and the new extension is appended without a
                             ' dot, so the kept part must already end in one. For example,
                             ' "clip.avi" with an extension length of 3 gives "clip." & "flv" =
-                            ' "clip.flv". The same length is cut from every row, whatever that
-                            ' row's own extension is. If it is longer than the text, Substring
-                            ' throws ArgumentOutOfRangeException, which ends the loop.
+                            ' "clip.flv". extension is set from each row's own name above.
                             lvMain.Items(countera).SubItems(2).Text = x.Text.Substring(0, x.Text.Length - extension.Length) & "flv"
                         Case Is = "WMV - Microsoft Windows Metafile"
                             lvMain.Items(countera).SubItems(2).Text = x.Text.Substring(0, x.Text.Length - extension.Length) & "wmv"

@@ -103,8 +103,8 @@ Partial Public Class frmMain
     Public filestoencodecounter As Integer = -1
 
     ''' <summary>
-    ''' One instance per form, created with the form rather than per run. Values left in it from an
-    ''' earlier run stay unless they are overwritten.
+    ''' One instance per form, created with the form rather than per run. Each run sets its argument
+    ''' and clears its result before the worker starts.
     ''' </summary>
     Dim mybackgroundworkerpassobject As New backgroundworkerpassobject()
     Public l As Integer = 0

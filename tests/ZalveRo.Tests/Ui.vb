@@ -92,6 +92,23 @@ Module Ui
         Return main
     End Function
 
+    ''' <summary>Chooses files of a folder in the Add Files dialog, by name as a user types them.</summary>
+    Public Sub AddFiles(ByVal main As Global.ZalveRo.frmMain, ByVal folder As String, ByVal ParamArray names As String())
+        Answer(Sub(dialog)
+                   Dim name As ComboBox = Controls(dialog).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                   name.Text = folder
+                   Click(dialog, "Open")
+                   name.Text = String.Join(" ", names.Select(Function(n) """" & n & """"))
+                   Click(dialog, "Open")
+               End Sub)
+        main.tstrbtnAddfiles.PerformClick()
+    End Sub
+
+    ''' <summary>The rows of the list, their columns joined by "|".</summary>
+    Public Function Rows(ByVal main As Global.ZalveRo.frmMain) As String()
+        Return main.lvMain.Items.Cast(Of ListViewItem).Select(Function(r) String.Join("|", r.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))).ToArray()
+    End Function
+
     ''' <summary>A new empty folder for one test.</summary>
     Public Function NewFolder() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "zalvero-" & Guid.NewGuid().ToString("N"))
