@@ -38,6 +38,7 @@ Module Ui
             work.Add(Sub()
                          Try
                              Settings.Reset()
+                             ApplyApplicationSettings()
                              body()
                          Catch ex As Exception
                              failure = ExceptionDispatchInfo.Capture(ex)
@@ -53,6 +54,17 @@ Module Ui
     End Sub
 
     ''' <summary>
+    ''' Applies the applicationSettings of the test project's App.config. Mono's settings provider
+    ''' reads them from the entry assembly's config, and the test domain has no entry assembly.
+    ''' </summary>
+    Private Sub ApplyApplicationSettings()
+        Dim section = DirectCast(Configuration.ConfigurationManager.GetSection("applicationSettings/ZalveRo.My.MySettings"), Configuration.ClientSettingsSection)
+        For Each setting As Configuration.SettingElement In section.Settings
+            Settings(setting.Name) = setting.Value.ValueXml.InnerText
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Hands each modal dialog that opens from now on to the next answer, in order; an answer
     ''' reads the dialog and closes it.
     ''' </summary>
@@ -64,15 +76,19 @@ Module Ui
                                    Dim dialog As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
                                    If dialog Is Nothing OrElse answered.Contains(dialog) Then Return
                                    answered.Add(dialog)
-                                   pending.Dequeue()(dialog)
+                                   ' Run from the dialog's own loop, not inside this tick, so that the
+                                   ' timer goes on ticking for the dialogs that the answer opens.
+                                   dialog.BeginInvoke(pending.Dequeue(), dialog)
                                    If pending.Count = 0 Then timer.Dispose()
                                End Sub
         timer.Start()
     End Sub
 
-    ''' <summary>The text of a message box that the program shows.</summary>
-    Public Function MessageText(ByVal box As Form) As String
-        Return CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+    ''' <summary>Closes a message box that the program shows, and returns its text.</summary>
+    Public Function CloseMessage(ByVal box As Form) As String
+        Dim text As String = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+        box.Close()
+        Return text
     End Function
 
     ''' <summary>Clicks the button with the given text on a dialog.</summary>
