@@ -5,8 +5,8 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Shared state for the batch: the source directory, the encoder location and the command text
-    ''' are set while files are added or during encoding, and read by later steps.
+    ''' Shared state for the batch: the full path of the source file, set for each row during
+    ''' encoding. The other batch fields are declared in frmMain.vb.
     ''' </summary>
     Public originalfilenamewithpath As String
 
