@@ -466,6 +466,8 @@ Partial Public Class frmMain
     ''' All six widths are saved on any column change, so the list must keep at least six columns.
     ''' </summary>
     Private Sub lvMain_ColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnWidthChangedEventArgs) Handles lvMain.ColumnWidthChanged
+        ' Mono raises this while InitializeComponent sets the widths; Windows only once the list has its handle.
+        If Not lvMain.IsHandleCreated Then Return
         My.Settings.Inputfilenamecolumnwidth = lvMain.Columns(0).Width
         My.Settings.Inputsizecolumnwidth = lvMain.Columns(1).Width
         My.Settings.Outputfilenamecolumnwidth = lvMain.Columns(2).Width

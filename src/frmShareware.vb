@@ -48,8 +48,11 @@ Public Class frmShareware
         End If
 
         ' More than 720 hours left counts as expired, the same as zero or a past end date.
+        ' Posted to the main form, so that it runs once the main form's Load is over: under Mono,
+        ' Application.Exit inside Load leaves the form disposed while it is being shown.
         If TimeRemaining <= 0 Or TimeRemaining > 720 Then
-            Application.Exit()
+            Me.Close()
+            Application.OpenForms(0).BeginInvoke(New MethodInvoker(AddressOf Application.Exit))
         End If
     End Sub
 

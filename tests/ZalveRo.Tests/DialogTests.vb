@@ -30,6 +30,7 @@ Public Class DialogTests
                               End Sub)
                        Dim main = ShowMain()
                        main.tstrmnuAbout.PerformClick()
+                       Application.DoEvents()
                        Assert.Equal("Your evaluation time of 30 days has expired, please register online now!", eval)
                        Assert.Equal(0, Application.OpenForms.Count)
                    End Sub)

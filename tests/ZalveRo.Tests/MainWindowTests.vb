@@ -113,13 +113,14 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub ListShowsThePositionDeletesRowsOnlyAndSavesWidths()
+    Public Sub ListShowsThePositionDeletesRowsOnlyAndKeepsTheSavedWidths()
         OnUiThread(Sub()
                        Dim folder As String = NewFolder()
                        For Each name As String In {"a.avi", "b.avi", "c.avi"}
                            File.WriteAllBytes(Path.Combine(folder, name), {})
                        Next
                        Dim main = ShowMain()
+                       Assert.Equal(223, main.lvMain.Columns(0).Width)
                        AddFiles(main, folder, "a.avi", "b.avi", "c.avi")
                        main.lvMain.Items(1).Selected = True
                        Assert.Equal("File 2/3", main.tstrslblMain.Text)
@@ -128,6 +129,8 @@ Public Class MainWindowTests
                        Assert.True(File.Exists(Path.Combine(folder, "b.avi")))
                        main.lvMain.Columns(2).Width = 150
                        Assert.Equal(150, Settings.Outputfilenamecolumnwidth)
+                       Dim reopened = ShowMain()
+                       Assert.Equal({223, 150}, {reopened.lvMain.Columns(0).Width, reopened.lvMain.Columns(2).Width})
                    End Sub)
     End Sub
 
