@@ -21,10 +21,10 @@ Partial Public Class frmMain
 
 
     ''' <summary>
-    ''' KeyDown fires before the pressed key reaches the text, so the saved value is the text as it
-    ''' was. SelectedIndexChanged covers picks made from the list.
+    ''' KeyUp fires after the pressed key has reached the text, so the saved value holds the last
+    ''' key typed. SelectedIndexChanged covers picks made from the list.
     ''' </summary>
-    Private Sub tstrcboVideoSize_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboVideoSize.KeyDown
+    Private Sub tstrcboVideoSize_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboVideoSize.KeyUp
         My.Settings.Videosize = tstrcboVideoSize.Text
 
     End Sub
@@ -34,7 +34,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub tstrcboVideoFramerate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboVideoFramerate.KeyDown
+    Private Sub tstrcboVideoFramerate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboVideoFramerate.KeyUp
         My.Settings.Videoframerate = tstrcboVideoFramerate.Text
 
     End Sub
@@ -44,7 +44,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub tstrcboVideoBitrate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboVideoBitrate.KeyDown
+    Private Sub tstrcboVideoBitrate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboVideoBitrate.KeyUp
         My.Settings.Videobitrate = tstrcboVideoBitrate.Text
 
     End Sub
@@ -83,7 +83,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub tstrcboAudioBitrate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboAudioBitrate.KeyDown
+    Private Sub tstrcboAudioBitrate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboAudioBitrate.KeyUp
         My.Settings.AudioBitrate = tstrcboAudioBitrate.Text
 
     End Sub
@@ -146,8 +146,8 @@ Partial Public Class frmMain
             For Each filename In OpenFileDialog1.FileNames
                 destinationfile = New FileInfo(filename)
                 filename = destinationfile.Name
-                ' Only one directory is kept. Every row is later resolved against the directory of
-                ' the most recently added file.
+                ' Each row keeps its own directory in its Tag, and the encode resolves the row
+                ' against it; mydocumentspath holds the directory of the most recently added file.
                 selecteddirectory = destinationfile.DirectoryName & "\"
                 counter = counter + 1
                 Try
@@ -156,7 +156,7 @@ Partial Public Class frmMain
 
                 End Try
                 Try
-                    lvMain.Items.Add(filename)
+                    lvMain.Items.Add(filename).Tag = selecteddirectory
                 Catch ex As Exception
 
                 End Try
@@ -336,17 +336,17 @@ Partial Public Class frmMain
             For Each myListViewItem In lvMain.Items
                 filestoencodecounter = filestoencodecounter + 1
                 If Not lvMain.Items(filestoencodecounter).SubItems(4).Text = "success" Then
-                    originalfilenamewithpath = mydocumentspath & myListViewItem.Text
-                    If Not FileIO.FileSystem.DirectoryExists(mydocumentspath & "\backup") Then
+                    originalfilenamewithpath = myListViewItem.Tag & myListViewItem.Text
+                    If Not FileIO.FileSystem.DirectoryExists(myListViewItem.Tag & "\backup") Then
 
-                        FileIO.FileSystem.CreateDirectory(mydocumentspath & "\backup")
+                        FileIO.FileSystem.CreateDirectory(myListViewItem.Tag & "\backup")
 
                     End If
 
 
                     ' The backup is made before encoding and overwrites any earlier backup of the
                     ' same name, so it holds the file as it was just before this run.
-                    FileIO.FileSystem.CopyFile(originalfilenamewithpath, mydocumentspath & "\backup\" & myListViewItem.Text, True)
+                    FileIO.FileSystem.CopyFile(originalfilenamewithpath, myListViewItem.Tag & "\backup\" & myListViewItem.Text, True)
                     Try
                         ffmpegPath = FileIO.SpecialDirectories.CurrentUserApplicationData.ToString
                     Catch ex As Exception
@@ -402,9 +402,9 @@ Partial Public Class frmMain
                     End If
 
                     originalfilenamewithoutpath = myListViewItem.Text
-                    ' Removing the file name from the full path leaves the directory with its
-                    ' trailing backslash, because mydocumentspath always ends in "\".
-                    Dim originalDirectoryPath As String = originalfilenamewithpath.Replace(originalfilenamewithoutpath, "")
+                    ' Cutting the file name from the end of the full path leaves the directory with
+                    ' its trailing backslash, because the row's directory always ends in "\".
+                    Dim originalDirectoryPath As String = originalfilenamewithpath.Substring(0, originalfilenamewithpath.Length - originalfilenamewithoutpath.Length)
                     ' The encoder command is assembled as input, then presetargument, then the
                     ' per-file options, then the quoted output path. The output goes into the
                     ' source file's own directory, named from column 2 of the row.
@@ -436,8 +436,10 @@ Partial Public Class frmMain
 
             tstrslblMain.Text = "Done"
             ToolStripProgressBar1.Visible = False
-            ' Restores the -1 starting value that the increment at the top of the loop depends on.
+            ' Restores the -1 starting value that the increment at the top of the loop depends on,
+            ' and clears a Stop, so the next Encode runs.
             filestoencodecounter = -1
+            cancel = False
         End If
     End Sub
 
@@ -488,8 +490,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub tstrbrnOpenoutputfolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrbrnOpenoutputfolder.Click
-        ' Opens the directory of the most recently added files, which is also where outputs and
-        ' the backup folder are written.
+        ' Opens the directory of the most recently added files, which is also where their outputs
+        ' and backup folder are written.
         ' The trailing backslash is left out: Mono reads it as an unfinished escape and starts nothing.
         System.Diagnostics.Process.Start("explorer.exe", mydocumentspath?.TrimEnd("\"c))
     End Sub
@@ -504,7 +506,7 @@ Partial Public Class frmMain
         Next
     End Sub
 
-    Private Sub tstrcboAudioSamplingrate_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstrcboAudioSamplingrate.KeyDown
+    Private Sub tstrcboAudioSamplingrate_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstrcboAudioSamplingrate.KeyUp
         My.Settings.AudioSamplingrate = tstrcboAudioSamplingrate.Text
 
     End Sub

@@ -35,6 +35,17 @@ Partial Public Class frmMain
         While Not ffmpeg.StandardError.EndOfStream
             Dim outputline As String = ffmpeg.StandardError.ReadLine()
 
+            ' Stop cancels the worker: the encoder is ended and the row is marked "failed".
+            If BackgroundWorker1.CancellationPending Then
+                myargument.processoutput = Nothing
+                Try
+                    ffmpeg.Kill()
+                Catch ex As Exception
+
+                End Try
+                Exit While
+            End If
+
             If outputline.Contains("Press [q] to stop encoding") Then
                 ' The result becomes "success" only if this text appears; otherwise the row is
                 ' marked "failed" when the work completes.
@@ -77,16 +88,17 @@ Partial Public Class frmMain
 
 
         End While
-        ' The result is set only after standard error has closed.
+        ' The result is set only after standard error has closed or Stop has ended the encoder.
         e.Result = myargument
         ffmpeg.WaitForExit()
+        ffmpeg.Dispose()
     End Sub
 
 
     Private Sub BackgroundWorker1_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
         ToolStripProgressBar1.Visible = True
         If cancel = True Then
-            Thread.CurrentThread.Abort()
+            BackgroundWorker1.CancelAsync()
             Exit Sub
         End If
 
@@ -144,9 +156,9 @@ Partial Public Class frmMain
         Select Case myargument.processoutput
             Case "success"
                 Try
-                    ' The folder and column 2 text are joined with no separator added. Size is in
-                    ' units of 1000 bytes, with no decimals and grouped digits.
-                    lvMain.Items(filestoencodecounter).SubItems(3).Text = FormatNumber(FileIO.FileSystem.GetFileInfo(mydocumentspath & lvMain.Items(filestoencodecounter).SubItems(2).Text).Length / 1000, 0, , , TriState.True) & " KB"
+                    ' The row's folder and column 2 text are joined with no separator added. Size is
+                    ' in units of 1000 bytes, with no decimals and grouped digits.
+                    lvMain.Items(filestoencodecounter).SubItems(3).Text = FormatNumber(FileIO.FileSystem.GetFileInfo(lvMain.Items(filestoencodecounter).Tag & lvMain.Items(filestoencodecounter).SubItems(2).Text).Length / 1000, 0, , , TriState.True) & " KB"
                 Catch ex As Exception
 
                 End Try

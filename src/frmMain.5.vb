@@ -157,7 +157,7 @@ Partial Public Class frmMain
                 Case Is = "DVD - PAL High Quality Fullscreen"
                     presetargument = "-f dvd -target pal-dvd -aspect 4:3 -mbd rd -trellis -mv0 -cmp 0 -subcmp 2"
                     tstrcboVideoBitrate.Text = "8000"
-                    tstrcboVideoSize.Text = "720x480"
+                    tstrcboVideoSize.Text = "720x576"
 
                 ' Only the argument and the video bitrate are set. Size and frame rate stay at the
                 ' baseline 480x360 and 25.

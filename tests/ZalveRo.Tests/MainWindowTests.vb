@@ -31,6 +31,8 @@ Public Class MainWindowTests
                        Assert.Equal({"a.flv", "b.mp4", "c.mp4"}, main.lvMain.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(2).Text))
                        Assert.Equal({"704x384", "29.97", "1000", "48000", "112", "0"}, {main.tstrcboVideoSize.Text, main.tstrcboVideoFramerate.Text, main.tstrcboVideoBitrate.Text, main.tstrcboAudioSamplingrate.Text, main.tstrcboAudioBitrate.Text, main.tstrtxtVideoPaddingtop.Text})
                        Assert.StartsWith("-f mp4 -vcodec libx264 -aspect 16:9 ", main.presetargument)
+                       main.tstrcboFiletype.SelectedItem = "DVD - PAL High Quality Fullscreen"
+                       Assert.Equal("720x576", main.tstrcboVideoSize.Text)
                    End Sub)
     End Sub
 
@@ -63,6 +65,33 @@ Public Class MainWindowTests
                        Assert.Equal("failed", main.lvMain.Items(6).SubItems(4).Text)
                        Assert.Equal(Enumerable.Repeat("success", 6), main.lvMain.Items.Cast(Of ListViewItem).Take(6).Select(Function(r) r.SubItems(4).Text))
                        Assert.Equal("Done", main.tstrslblMain.Text)
+                   End Sub)
+    End Sub
+
+    ' Stop, clicked at a progress report, fails the file being encoded and the rest of the batch;
+    ' Encode then runs again and writes each row beside its own source, of two folders.
+    <Fact>
+    Public Sub StopFailsTheBatchAndEncodeAgainWritesEachRowBesideItsSource()
+        OnUiThread(Sub()
+                       Dim folders As String() = {NewFolder(), NewFolder()}
+                       Dim main = ShowMain()
+                       For i As Integer = 0 To 1
+                           MakeClip(Path.Combine(folders(i), "clip" & i & ".mkv"), 20)
+                           AddFiles(main, folders(i), "clip" & i & ".mkv")
+                       Next
+                       main.tstrcboFiletype.SelectedItem = "MP4 Widescreen"
+                       Dim stopping As Boolean = True
+                       AddHandler main.BackgroundWorker1.ProgressChanged, Sub() If stopping Then main.tstrbtnStop.PerformClick()
+                       main.tstrbtnEncode.PerformClick()
+                       Assert.Equal({"failed", "failed"}, main.lvMain.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(4).Text))
+                       stopping = False
+                       main.tstrbtnEncode.PerformClick()
+                       For i As Integer = 0 To 1
+                           Dim row As ListViewItem = main.lvMain.Items(i)
+                           Assert.Equal("success", row.SubItems(4).Text)
+                           Assert.Equal(FormatNumber(New FileInfo(Path.Combine(folders(i), "clip" & i & ".mp4")).Length / 1000, 0, , , TriState.True) & " KB", row.SubItems(3).Text)
+                           Assert.True(File.Exists(Path.Combine(folders(i), "backup", "clip" & i & ".mkv")))
+                       Next
                    End Sub)
     End Sub
 

@@ -132,9 +132,9 @@ Module Ui
         Return folder
     End Function
 
-    ''' <summary>Makes a two-second test clip with a sine tone, with Debian's ffmpeg.</summary>
-    Public Function MakeClip(ByVal file As String) As String
-        Dim ffmpeg As Process = Process.Start(New ProcessStartInfo("/usr/bin/ffmpeg", "-nostdin -loglevel error -y -f lavfi -i testsrc=duration=2:size=320x240:rate=25 -f lavfi -i sine=duration=2 -shortest -c:v mpeg4 -c:a mp3 """ & file & """") With {.UseShellExecute = False})
+    ''' <summary>Makes a test clip with a sine tone, two seconds long unless told, with Debian's ffmpeg.</summary>
+    Public Function MakeClip(ByVal file As String, Optional ByVal seconds As Integer = 2) As String
+        Dim ffmpeg As Process = Process.Start(New ProcessStartInfo("/usr/bin/ffmpeg", "-nostdin -loglevel error -y -f lavfi -i testsrc=duration=" & seconds & ":size=320x240:rate=25 -f lavfi -i sine=duration=" & seconds & " -shortest -c:v mpeg4 -c:a mp3 """ & file & """") With {.UseShellExecute = False})
         ffmpeg.WaitForExit()
         Return file
     End Function
