@@ -26,7 +26,7 @@ Partial Class frmAboutfull
         Me.lblInternational = New System.Windows.Forms.Label
         Me.lblUS = New System.Windows.Forms.Label
         Me.lblRights = New System.Windows.Forms.Label
-        Me.lbl = New System.Windows.Forms.Label
+        Me.lblCopyright = New System.Windows.Forms.Label
         Me.lblVersion = New System.Windows.Forms.Label
         Me.lblTitle = New System.Windows.Forms.Label
         Me.lblWebsite = New System.Windows.Forms.Label
@@ -70,16 +70,16 @@ Partial Class frmAboutfull
         Me.lblRights.TabIndex = 40
         Me.lblRights.Text = "All rights reserved"
         '
-        'lbl
+        'lblCopyright
         '
-        Me.lbl.AutoSize = True
-        Me.lbl.BackColor = System.Drawing.Color.Transparent
-        Me.lbl.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl.Location = New System.Drawing.Point(21, 132)
-        Me.lbl.Name = "lbl"
-        Me.lbl.Size = New System.Drawing.Size(163, 13)
-        Me.lbl.TabIndex = 39
-        Me.lbl.Text = "© 2009 Calsavo Corporation"
+        Me.lblCopyright.AutoSize = True
+        Me.lblCopyright.BackColor = System.Drawing.Color.Transparent
+        Me.lblCopyright.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblCopyright.Location = New System.Drawing.Point(21, 132)
+        Me.lblCopyright.Name = "lblCopyright"
+        Me.lblCopyright.Size = New System.Drawing.Size(163, 13)
+        Me.lblCopyright.TabIndex = 39
+        Me.lblCopyright.Text = "© 2009 Calsavo Corporation"
         '
         'lblVersion
         '
@@ -181,7 +181,7 @@ Partial Class frmAboutfull
         Me.Controls.Add(Me.lblInternational)
         Me.Controls.Add(Me.lblUS)
         Me.Controls.Add(Me.lblRights)
-        Me.Controls.Add(Me.lbl)
+        Me.Controls.Add(Me.lblCopyright)
         Me.Controls.Add(Me.lblVersion)
         Me.Controls.Add(Me.lblTitle)
         Me.Controls.Add(Me.lblWebsite)
@@ -208,7 +208,7 @@ Partial Class frmAboutfull
     Friend WithEvents lblInternational As System.Windows.Forms.Label
     Friend WithEvents lblUS As System.Windows.Forms.Label
     Friend WithEvents lblRights As System.Windows.Forms.Label
-    Friend WithEvents lbl As System.Windows.Forms.Label
+    Friend WithEvents lblCopyright As System.Windows.Forms.Label
     Friend WithEvents lblVersion As System.Windows.Forms.Label
     Friend WithEvents lblTitle As System.Windows.Forms.Label
     Friend WithEvents lblWebsite As System.Windows.Forms.Label

@@ -4,7 +4,7 @@ Partial Class frmMain
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents lvMain As System.Windows.Forms.ListView
     Friend WithEvents chdrInputvideo As System.Windows.Forms.ColumnHeader
-    Friend WithEvents chdrTargetFLVfile As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chdrTargetfile As System.Windows.Forms.ColumnHeader
     Friend WithEvents trstrMain As System.Windows.Forms.ToolStrip
     Friend WithEvents tstrbtnAddfiles As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator

@@ -24,7 +24,7 @@ Partial Class frmMain
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
         Me.tstrbtnStop = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator18 = New System.Windows.Forms.ToolStripSeparator
-        Me.tstrbrnOpenoutputfolder = New System.Windows.Forms.ToolStripButton
+        Me.tstrbtnOpenoutputfolder = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator14 = New System.Windows.Forms.ToolStripSeparator
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
         Me.ToolStripButton3 = New System.Windows.Forms.ToolStripButton
@@ -105,7 +105,7 @@ Partial Class frmMain
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
         Me.chdrInputvideo = New System.Windows.Forms.ColumnHeader
         Me.chdrInputSize = New System.Windows.Forms.ColumnHeader
-        Me.chdrTargetFLVfile = New System.Windows.Forms.ColumnHeader
+        Me.chdrTargetfile = New System.Windows.Forms.ColumnHeader
         Me.chdrOutputSize = New System.Windows.Forms.ColumnHeader
         Me.chdrResult = New System.Windows.Forms.ColumnHeader
         Me.cmnuMain.SuspendLayout()
@@ -120,7 +120,7 @@ Partial Class frmMain
         Me.lvMain.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.lvMain.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.chdrInputvideo, Me.chdrInputSize, Me.chdrTargetFLVfile, Me.chdrOutputSize, Me.chdrResult, Me.chdrTime})
+        Me.lvMain.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.chdrInputvideo, Me.chdrInputSize, Me.chdrTargetfile, Me.chdrOutputSize, Me.chdrResult, Me.chdrTime})
         Me.lvMain.ContextMenuStrip = Me.cmnuMain
         Me.lvMain.FullRowSelect = True
         Me.lvMain.Location = New System.Drawing.Point(0, 154)
@@ -152,7 +152,7 @@ Partial Class frmMain
         Me.DeleteToolStripMenuItem.Visible = False
         'trstrMain
         Me.trstrMain.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me.trstrMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tstrbtnAddfiles, Me.ToolStripSeparator1, Me.ToolStripLabel7, Me.tstrcboFiletype, Me.ToolStripSeparator21, Me.tstrbtnEncode, Me.ToolStripSeparator2, Me.tstrbtnStop, Me.ToolStripSeparator18, Me.tstrbrnOpenoutputfolder, Me.ToolStripSeparator14})
+        Me.trstrMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tstrbtnAddfiles, Me.ToolStripSeparator1, Me.ToolStripLabel7, Me.tstrcboFiletype, Me.ToolStripSeparator21, Me.tstrbtnEncode, Me.ToolStripSeparator2, Me.tstrbtnStop, Me.ToolStripSeparator18, Me.tstrbtnOpenoutputfolder, Me.ToolStripSeparator14})
         Me.trstrMain.Location = New System.Drawing.Point(0, 24)
         Me.trstrMain.Name = "trstrMain"
         Me.trstrMain.Size = New System.Drawing.Size(850, 52)
@@ -208,15 +208,15 @@ Partial Class frmMain
         Me.ToolStripSeparator18.Name = "ToolStripSeparator18"
         Me.ToolStripSeparator18.Size = New System.Drawing.Size(6, 52)
         Me.ToolStripSeparator18.Visible = False
-        'tstrbrnOpenoutputfolder
-        Me.tstrbrnOpenoutputfolder.Image = CType(resources.GetObject("tstrbrnOpenoutputfolder.Image"), System.Drawing.Image)
-        Me.tstrbrnOpenoutputfolder.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me.tstrbrnOpenoutputfolder.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.tstrbrnOpenoutputfolder.Name = "tstrbrnOpenoutputfolder"
-        Me.tstrbrnOpenoutputfolder.Size = New System.Drawing.Size(79, 49)
-        Me.tstrbrnOpenoutputfolder.Text = "       Open       "
-        Me.tstrbrnOpenoutputfolder.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
-        Me.tstrbrnOpenoutputfolder.ToolTipText = "Open Folder"
+        'tstrbtnOpenoutputfolder
+        Me.tstrbtnOpenoutputfolder.Image = CType(resources.GetObject("tstrbtnOpenoutputfolder.Image"), System.Drawing.Image)
+        Me.tstrbtnOpenoutputfolder.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.tstrbtnOpenoutputfolder.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.tstrbtnOpenoutputfolder.Name = "tstrbtnOpenoutputfolder"
+        Me.tstrbtnOpenoutputfolder.Size = New System.Drawing.Size(79, 49)
+        Me.tstrbtnOpenoutputfolder.Text = "       Open       "
+        Me.tstrbtnOpenoutputfolder.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.tstrbtnOpenoutputfolder.ToolTipText = "Open Folder"
         'ToolStripSeparator14
         Me.ToolStripSeparator14.Name = "ToolStripSeparator14"
         Me.ToolStripSeparator14.Size = New System.Drawing.Size(6, 52)
@@ -600,9 +600,9 @@ Partial Class frmMain
         'chdrInputSize
         Me.chdrInputSize.Text = "Size"
         Me.chdrInputSize.Width = My.MySettings.Default.Inputsizecolumnwidth
-        'chdrTargetFLVfile
-        Me.chdrTargetFLVfile.Text = "Target Filename"
-        Me.chdrTargetFLVfile.Width = My.MySettings.Default.Outputfilenamecolumnwidth
+        'chdrTargetfile
+        Me.chdrTargetfile.Text = "Target Filename"
+        Me.chdrTargetfile.Width = My.MySettings.Default.Outputfilenamecolumnwidth
         'chdrOutputSize
         Me.chdrOutputSize.Text = "Size"
         Me.chdrOutputSize.Width = My.MySettings.Default.Outputsizecolumnwidth

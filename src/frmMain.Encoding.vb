@@ -75,10 +75,10 @@ Partial Public Class frmMain
                 ' A failed conversion or division skips this progress update and keeps reading
                 ' output.
                 Try 'Prevent the crash of the whole program if the CPU jams in heavy workload while encoding. 
-                    Dim percentagedonestring As Integer
-                    percentagedonestring = Val((currentencodingpositionstring / totaltimeinseconds) * 100)
+                    Dim percentagedone As Integer
+                    percentagedone = Val((currentencodingpositionstring / totaltimeinseconds) * 100)
 
-                    BackgroundWorker1.ReportProgress(percentagedonestring)
+                    BackgroundWorker1.ReportProgress(percentagedone)
                 Catch ex As Exception
 
                 End Try
@@ -103,17 +103,17 @@ Partial Public Class frmMain
 
         Dim numhours, numminutes, numseconds As Double
         Dim totaltimeremaining As Integer
-        Dim remaingingtimeinseconds As Integer
+        Dim remainingtimeinseconds As Integer
         ' Projects the total time from the elapsed time and percentage, with Math.Max avoiding
         ' division by zero at 0%. For example, 30 s at 25% gives 120 s total and 90 s left, shown
         ' as 1 minute 30 seconds.
         totaltimeremaining = mystopwatch.Elapsed.TotalSeconds * 100 / Math.Max(e.ProgressPercentage, 1)
-        remaingingtimeinseconds = totaltimeremaining - mystopwatch.Elapsed.TotalSeconds
+        remainingtimeinseconds = totaltimeremaining - mystopwatch.Elapsed.TotalSeconds
 
-        numhours = Math.Truncate(remaingingtimeinseconds / 3600)
-        remaingingtimeinseconds = remaingingtimeinseconds - (numhours * 60 * 60)
-        numminutes = Math.Truncate(remaingingtimeinseconds / 60)
-        numseconds = Math.Truncate(remaingingtimeinseconds - (numminutes * 60))
+        numhours = Math.Truncate(remainingtimeinseconds / 3600)
+        remainingtimeinseconds = remainingtimeinseconds - (numhours * 60 * 60)
+        numminutes = Math.Truncate(remainingtimeinseconds / 60)
+        numseconds = Math.Truncate(remainingtimeinseconds - (numminutes * 60))
 
         Try
 
@@ -204,7 +204,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub OpenOutputFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenOutputFolderToolStripMenuItem.Click
-        Process.Start("explorer.exe", mydocumentspath?.TrimEnd("\"c))
+        Process.Start("explorer.exe", lastaddeddirectory?.TrimEnd("\"c))
     End Sub
 
 End Class

@@ -24,7 +24,7 @@ Partial Public Class frmMain
     ''' KeyUp fires after the pressed key has reached the text, so the saved value holds the last
     ''' key typed. SelectedIndexChanged covers picks made from the list.
     ''' </summary>
-    Private Sub tstrcboVideoSize_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboVideoSize.KeyUp
+    Private Sub tstrcboVideoSize_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboVideoSize.KeyUp
         My.Settings.Videosize = tstrcboVideoSize.Text
 
     End Sub
@@ -34,7 +34,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub tstrcboVideoFramerate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboVideoFramerate.KeyUp
+    Private Sub tstrcboVideoFramerate_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboVideoFramerate.KeyUp
         My.Settings.Videoframerate = tstrcboVideoFramerate.Text
 
     End Sub
@@ -44,7 +44,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub tstrcboVideoBitrate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboVideoBitrate.KeyUp
+    Private Sub tstrcboVideoBitrate_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboVideoBitrate.KeyUp
         My.Settings.Videobitrate = tstrcboVideoBitrate.Text
 
     End Sub
@@ -83,7 +83,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub tstrcboAudioBitrate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboAudioBitrate.KeyUp
+    Private Sub tstrcboAudioBitrate_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tstrcboAudioBitrate.KeyUp
         My.Settings.AudioBitrate = tstrcboAudioBitrate.Text
 
     End Sub
@@ -147,11 +147,11 @@ Partial Public Class frmMain
                 destinationfile = New FileInfo(filename)
                 filename = destinationfile.Name
                 ' Each row keeps its own directory in its Tag, and the encode resolves the row
-                ' against it; mydocumentspath holds the directory of the most recently added file.
+                ' against it; lastaddeddirectory holds the directory of the most recently added file.
                 selecteddirectory = destinationfile.DirectoryName & "\"
                 counter = counter + 1
                 Try
-                    mydocumentspath = selecteddirectory
+                    lastaddeddirectory = selecteddirectory
                 Catch ex As Exception
 
                 End Try
@@ -163,7 +163,7 @@ Partial Public Class frmMain
                 Try
                     ' Size is shown in thousands of bytes with digit grouping and no decimals. For
                     ' example, 2,500,000 bytes shows as "2,500 KB".
-                    lvMain.Items(counter).SubItems.Add(FormatNumber(FileIO.FileSystem.GetFileInfo(mydocumentspath & filename).Length / 1000, 0, , , TriState.True) & " KB")
+                    lvMain.Items(counter).SubItems.Add(FormatNumber(FileIO.FileSystem.GetFileInfo(lastaddeddirectory & filename).Length / 1000, 0, , , TriState.True) & " KB")
                 Catch ex As Exception
 
                 End Try
@@ -489,11 +489,11 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub tstrbrnOpenoutputfolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrbrnOpenoutputfolder.Click
+    Private Sub tstrbtnOpenoutputfolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrbtnOpenoutputfolder.Click
         ' Opens the directory of the most recently added files, which is also where their outputs
         ' and backup folder are written.
         ' The trailing backslash is left out: Mono reads it as an unfinished escape and starts nothing.
-        System.Diagnostics.Process.Start("explorer.exe", mydocumentspath?.TrimEnd("\"c))
+        System.Diagnostics.Process.Start("explorer.exe", lastaddeddirectory?.TrimEnd("\"c))
     End Sub
 
     ''' <summary>
@@ -506,7 +506,7 @@ Partial Public Class frmMain
         Next
     End Sub
 
-    Private Sub tstrcboAudioSamplingrate_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstrcboAudioSamplingrate.KeyUp
+    Private Sub tstrcboAudioSamplingrate_KeyUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstrcboAudioSamplingrate.KeyUp
         My.Settings.AudioSamplingrate = tstrcboAudioSamplingrate.Text
 
     End Sub

@@ -29,7 +29,7 @@ Partial Public Class frmMain
     Friend WithEvents tstrmnuDeinterlace As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents tstrslblMain As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents tstrbrnOpenoutputfolder As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tstrbtnOpenoutputfolder As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
@@ -76,7 +76,7 @@ Partial Public Class frmMain
     Public ffmpegPath As String = SpecialDirectories.CurrentUserApplicationData.ToString
 
 
-    Public mydocumentspath As String
+    Public lastaddeddirectory As String
 
     Public selecteddirectory As String
     ''' <summary>

@@ -26,7 +26,7 @@ Partial Class frmProblems
         Me.rtfMessagebody = New System.Windows.Forms.RichTextBox
         Me.lblMessage = New System.Windows.Forms.Label
         Me.lblReply = New System.Windows.Forms.Label
-        Me.txtUsername = New System.Windows.Forms.TextBox
+        Me.txtReplyaddress = New System.Windows.Forms.TextBox
         Me.btnCancel = New System.Windows.Forms.Button
         Me.lblComments = New System.Windows.Forms.Label
         Me.SuspendLayout()
@@ -68,12 +68,12 @@ Partial Class frmProblems
         Me.lblReply.TabIndex = 3
         Me.lblReply.Text = "Reply to email address:"
         '
-        'txtUsername
+        'txtReplyaddress
         '
-        Me.txtUsername.Location = New System.Drawing.Point(157, 30)
-        Me.txtUsername.Name = "txtUsername"
-        Me.txtUsername.Size = New System.Drawing.Size(293, 20)
-        Me.txtUsername.TabIndex = 0
+        Me.txtReplyaddress.Location = New System.Drawing.Point(157, 30)
+        Me.txtReplyaddress.Name = "txtReplyaddress"
+        Me.txtReplyaddress.Size = New System.Drawing.Size(293, 20)
+        Me.txtReplyaddress.TabIndex = 0
         '
         'btnCancel
         '
@@ -101,7 +101,7 @@ Partial Class frmProblems
         Me.ClientSize = New System.Drawing.Size(462, 286)
         Me.Controls.Add(Me.lblComments)
         Me.Controls.Add(Me.btnCancel)
-        Me.Controls.Add(Me.txtUsername)
+        Me.Controls.Add(Me.txtReplyaddress)
         Me.Controls.Add(Me.lblReply)
         Me.Controls.Add(Me.lblMessage)
         Me.Controls.Add(Me.rtfMessagebody)
@@ -125,7 +125,7 @@ Partial Class frmProblems
     Friend WithEvents rtfMessagebody As System.Windows.Forms.RichTextBox
     Friend WithEvents lblMessage As System.Windows.Forms.Label
     Friend WithEvents lblReply As System.Windows.Forms.Label
-    Friend WithEvents txtUsername As System.Windows.Forms.TextBox
+    Friend WithEvents txtReplyaddress As System.Windows.Forms.TextBox
     Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents lblComments As System.Windows.Forms.Label
 End Class

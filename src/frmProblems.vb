@@ -12,7 +12,7 @@ Public Class frmProblems
 			Dim msg As New MailMessage(My.Settings.FromEmailAddress, My.Settings.SendToEmailAddress)
 			msg.Priority = MailPriority.High
 			'Check user isn't leaving fields blank
-			If Me.txtUsername.Text = "" Then
+			If Me.txtReplyaddress.Text = "" Then
 				MsgBox("Please enter email address to which we should reply")
 				Exit Sub
 
@@ -30,11 +30,11 @@ Public Class frmProblems
             msg.Subject = "Problem - FLV Converter"
             ' The reply address appears only in the body; the sender stays the configured From
             ' address.
-            msg.Body = String.Concat(New String() {"From: " & Me.txtUsername.Text & vbNewLine & " Message: " & Me.rtfMessagebody.Text})
+            msg.Body = String.Concat(New String() {"From: " & Me.txtReplyaddress.Text & vbNewLine & " Message: " & Me.rtfMessagebody.Text})
             Dim SMTPClient As New SmtpClient(My.Settings.SMTPServerName)
             SMTPClient.Credentials = New System.Net.NetworkCredential(My.Settings.SMTPUserName, My.Settings.SMTPPassword)
             'To stop user sending blank fields
-            If Not (Me.rtfMessagebody.Text = "") Or Not (Me.txtUsername.Text = "") Then
+            If Not (Me.rtfMessagebody.Text = "") Or Not (Me.txtReplyaddress.Text = "") Then
                 ' The form closes only after Send returns; an SMTP failure leaves it open with the
                 ' entered text.
                 SMTPClient.Send(msg)

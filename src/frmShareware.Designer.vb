@@ -28,7 +28,7 @@ Partial Class frmShareware
         Me.lblInternational = New System.Windows.Forms.Label
         Me.lblUS = New System.Windows.Forms.Label
         Me.lblRights = New System.Windows.Forms.Label
-        Me.lbl = New System.Windows.Forms.Label
+        Me.lblCopyright = New System.Windows.Forms.Label
         Me.lblVersion = New System.Windows.Forms.Label
         Me.lblTitle = New System.Windows.Forms.Label
         Me.lblShareware = New System.Windows.Forms.Label
@@ -74,16 +74,16 @@ Partial Class frmShareware
         Me.lblRights.TabIndex = 44
         Me.lblRights.Text = "All rights reserved"
         '
-        'lbl
+        'lblCopyright
         '
-        Me.lbl.AutoSize = True
-        Me.lbl.BackColor = System.Drawing.Color.Transparent
-        Me.lbl.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbl.Location = New System.Drawing.Point(15, 119)
-        Me.lbl.Name = "lbl"
-        Me.lbl.Size = New System.Drawing.Size(163, 13)
-        Me.lbl.TabIndex = 43
-        Me.lbl.Text = "© 2009 Calsavo Corporation"
+        Me.lblCopyright.AutoSize = True
+        Me.lblCopyright.BackColor = System.Drawing.Color.Transparent
+        Me.lblCopyright.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblCopyright.Location = New System.Drawing.Point(15, 119)
+        Me.lblCopyright.Name = "lblCopyright"
+        Me.lblCopyright.Size = New System.Drawing.Size(163, 13)
+        Me.lblCopyright.TabIndex = 43
+        Me.lblCopyright.Text = "© 2009 Calsavo Corporation"
         '
         'lblVersion
         '
@@ -210,7 +210,7 @@ Partial Class frmShareware
         Me.Controls.Add(Me.lblInternational)
         Me.Controls.Add(Me.lblUS)
         Me.Controls.Add(Me.lblRights)
-        Me.Controls.Add(Me.lbl)
+        Me.Controls.Add(Me.lblCopyright)
         Me.Controls.Add(Me.lblVersion)
         Me.Controls.Add(Me.lblTitle)
         Me.Controls.Add(Me.lblShareware)
@@ -235,7 +235,7 @@ Partial Class frmShareware
     Friend WithEvents lblInternational As System.Windows.Forms.Label
     Friend WithEvents lblUS As System.Windows.Forms.Label
     Friend WithEvents lblRights As System.Windows.Forms.Label
-    Friend WithEvents lbl As System.Windows.Forms.Label
+    Friend WithEvents lblCopyright As System.Windows.Forms.Label
     Friend WithEvents lblVersion As System.Windows.Forms.Label
     Friend WithEvents lblTitle As System.Windows.Forms.Label
     Friend WithEvents lblShareware As System.Windows.Forms.Label

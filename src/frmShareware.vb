@@ -56,7 +56,7 @@ Public Class frmShareware
         End If
     End Sub
 
-    Private Sub frmAboutShareware_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmShareware_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Check the evaluation time and show the remaining days
         Dim TimeRemaining As Integer = DateDiff(DateInterval.Hour, Date.Now, My.Settings.Evaluationenddate)
 

@@ -69,7 +69,7 @@ Public Class DialogTests
                                       report = DirectCast(form, Global.ZalveRo.frmProblems)
                                       report.rtfMessagebody.Text = "It broke"
                                       report.btnSend.PerformClick()
-                                      report.txtUsername.Text = "me@here.example"
+                                      report.txtReplyaddress.Text = "me@here.example"
                                       report.rtfMessagebody.Text = ""
                                       report.btnSend.PerformClick()
                                       report.rtfMessagebody.Text = "It broke"
@@ -97,7 +97,7 @@ Public Class DialogTests
                        Dim report As New Global.ZalveRo.frmProblems()
                        Dim message As String = Nothing
                        Answer(Sub(form)
-                                  report.txtUsername.Text = "me@here.example"
+                                  report.txtReplyaddress.Text = "me@here.example"
                                   report.rtfMessagebody.Text = "It broke"
                                   report.btnSend.PerformClick()
                                   Assert.True(report.Visible)

@@ -125,7 +125,7 @@ Public Class MainWindowTests
                        Try
                            Dim main = ShowMain()
                            AddFiles(main, folder, "a.avi")
-                           For Each open As ToolStripItem In {main.tstrbrnOpenoutputfolder, main.OpenOutputFolderToolStripMenuItem}
+                           For Each open As ToolStripItem In {main.tstrbtnOpenoutputfolder, main.OpenOutputFolderToolStripMenuItem}
                                File.Delete(shown)
                                open.PerformClick()
                                Dim waited As Stopwatch = Stopwatch.StartNew()
