@@ -172,7 +172,7 @@ Partial Public Class frmMain
                     ' The extension is the text after the last dot. A name with no dot gives -1
                     ' here, so the whole name becomes the extension.
                     i = filename.LastIndexOf(".")
-                    extension = filename.Substring(i + 1, (filename.Length - i - 1).ToString)
+                    extension = filename.Substring(i + 1, filename.Length - i - 1)
 
                 Catch ex As Exception
 
@@ -332,7 +332,7 @@ Partial Public Class frmMain
     Private Sub tstrbtnEncode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstrbtnEncode.Click, tstrmnuEncode.Click
         tstrslblMain.Text = ""
         If BackgroundWorker1.IsBusy <> True Then
-            Dim myListViewItem As New ListViewItem
+            Dim myListViewItem As ListViewItem
             For Each myListViewItem In lvMain.Items
                 filestoencodecounter = filestoencodecounter + 1
                 If Not lvMain.Items(filestoencodecounter).SubItems(4).Text = "success" Then
@@ -348,7 +348,7 @@ Partial Public Class frmMain
                     ' same name, so it holds the file as it was just before this run.
                     FileIO.FileSystem.CopyFile(originalfilenamewithpath, myListViewItem.Tag & "\backup\" & myListViewItem.Text, True)
                     Try
-                        ffmpegPath = FileIO.SpecialDirectories.CurrentUserApplicationData.ToString
+                        ffmpegPath = FileIO.SpecialDirectories.CurrentUserApplicationData
                     Catch ex As Exception
 
                     End Try
@@ -500,7 +500,7 @@ Partial Public Class frmMain
     ''' Removes the selected rows from the list only. No files are touched.
     ''' </summary>
     Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
-        Dim myListViewItem As New ListViewItem
+        Dim myListViewItem As ListViewItem
         For Each myListViewItem In lvMain.SelectedItems
             lvMain.Items.Remove(myListViewItem)
         Next

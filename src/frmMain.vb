@@ -73,7 +73,7 @@ Partial Public Class frmMain
     ''' A field initializer, so it runs when the form is constructed, before InitializeComponent. If
     ''' the special folder cannot be resolved, construction fails there.
     ''' </summary>
-    Public ffmpegPath As String = SpecialDirectories.CurrentUserApplicationData.ToString
+    Public ffmpegPath As String = SpecialDirectories.CurrentUserApplicationData
 
 
     Public lastaddeddirectory As String

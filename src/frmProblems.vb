@@ -30,7 +30,7 @@ Public Class frmProblems
             msg.Subject = "Problem - FLV Converter"
             ' The reply address appears only in the body; the sender stays the configured From
             ' address.
-            msg.Body = String.Concat(New String() {"From: " & Me.txtReplyaddress.Text & vbNewLine & " Message: " & Me.rtfMessagebody.Text})
+            msg.Body = "From: " & Me.txtReplyaddress.Text & vbNewLine & " Message: " & Me.rtfMessagebody.Text
             Dim SMTPClient As New SmtpClient(My.Settings.SMTPServerName)
             SMTPClient.Credentials = New System.Net.NetworkCredential(My.Settings.SMTPUserName, My.Settings.SMTPPassword)
             'To stop user sending blank fields
