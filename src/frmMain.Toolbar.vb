@@ -402,9 +402,8 @@ Partial Public Class frmMain
                     End If
 
                     originalfilenamewithoutpath = myListViewItem.Text
-                    ' Cutting the file name from the end of the full path leaves the directory with
-                    ' its trailing backslash, because the row's directory always ends in "\".
-                    Dim originalDirectoryPath As String = originalfilenamewithpath.Substring(0, originalfilenamewithpath.Length - originalfilenamewithoutpath.Length)
+                    ' The row's directory, kept in its Tag, always ends in "\".
+                    Dim originalDirectoryPath As String = myListViewItem.Tag
                     ' The encoder command is assembled as input, then presetargument, then the
                     ' per-file options, then the quoted output path. The output goes into the
                     ' source file's own directory, named from column 2 of the row.
